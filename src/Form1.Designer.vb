@@ -267,7 +267,7 @@ Partial Class Form1
         'Form1
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(1124, 532)
         Me.Controls.Add(Me.lblScore)
         Me.Controls.Add(Me.GroupBox1)
