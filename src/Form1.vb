@@ -170,8 +170,8 @@ Public Class Form1
         ' clears playing and lets the bird drop here.
         If playerY >= stageMaxY Then
             MoveTimer.Enabled = False
-            Me.Close()
             GameOver.Show()
+            Me.Close()
         End If
     End Sub
 
