@@ -122,7 +122,7 @@ Public Class Form1Tests
             Tick(form.JumpTimer, 6)
         Next
         Assert.Equal(-19, form.picPlayer.Top)
-        Tick(form.MoveTimer)
+        Tick(form.MoveTimer) ' falls 10 to -9, still above the top
         Assert.False(Playing)
         Tick(form.MoveTimer)
         Assert.Equal(-9 + 20, form.picPlayer.Top)
@@ -132,9 +132,11 @@ Public Class Form1Tests
     Public Sub FallingToFloorShowsGameOverWithScore()
         StartPlay()
         form.picPipeT1.Left = 212
-        While Not form.IsDisposed
+        For i = 1 To 100
+            If form.IsDisposed Then Exit For
             Tick(form.MoveTimer)
-        End While
+        Next
+        Assert.True(form.IsDisposed)
         Dim over = Application.OpenForms.OfType(Of GameOver)().Single()
         Assert.Equal("Score: 1", over.lblScore.Text)
         over.Close()
