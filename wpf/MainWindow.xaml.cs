@@ -244,7 +244,7 @@ namespace FlappyBird
             // The ball is safe only if it lies wholly inside the gap vertically once the pipe
             // reaches it. Once the pipe's left edge is not to the right of the ball, any overlap
             // with the pipe ends the game.
-            if ((LeftSide < LeftCircleRight) && (HighTop <= TopCircle) && (BottomCircle <= HighBottom))
+            if ((LeftSide <= LeftCircleRight) && (HighTop <= TopCircle) && (BottomCircle <= HighBottom))
             {
 
             }
