@@ -30,8 +30,10 @@ Public Class Form1
     End Sub
 
     Private Sub Form1_Click(sender As Object, e As EventArgs) Handles MyBase.Click
-        jumping = True
-        JumpTimer.Enabled = True
+        If playing Then
+            jumping = True
+            JumpTimer.Enabled = True
+        End If
     End Sub 'lets the jump timer know when to jump
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
