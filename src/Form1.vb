@@ -14,7 +14,7 @@ Public Class Form1
     ''' <summary>
     ''' Space and Up start a jump only while playing.
     ''' </summary>
-    Private Sub GroupBox1_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
+    Private Sub Form1_KeyDown(sender As Object, e As KeyEventArgs) Handles MyBase.KeyDown
         Select Case e.KeyCode
             Case Keys.Space
                 If playing Then
