@@ -54,28 +54,27 @@ Public Class Form1
 
         picPipeB1.Location = New Point(picPipeT1.Location.X, picPipeT1.Size.Height + gapSize)
         ' The bottom pipe starts gapSize below the top pipe and reaches the box floor: a top
-        ' height of 165 gives Y 315 and height 484 - 315 = 169. The height uses a literal 150, so
-        ' it meets the floor only while gapSize is 150.
-        picPipeB1.Size = New Size(picPipeT1.Size.Width, GroupBox1.Size.Height - (picPipeT1.Size.Height + 150))
+        ' height of 165 gives Y 315 and height 484 - 315 = 169.
+        picPipeB1.Size = New Size(picPipeT1.Size.Width, GroupBox1.Size.Height - (picPipeT1.Size.Height + gapSize))
 
 
         picPipeB2.Location = New Point(picPipeT2.Location.X, picPipeT2.Size.Height + gapSize)
-        picPipeB2.Size = New Size(picPipeT2.Size.Width, GroupBox1.Size.Height - (picPipeT2.Size.Height + 150))
+        picPipeB2.Size = New Size(picPipeT2.Size.Width, GroupBox1.Size.Height - (picPipeT2.Size.Height + gapSize))
 
 
         picPipeB3.Location = New Point(picPipeT3.Location.X, picPipeT3.Size.Height + gapSize)
-        picPipeB3.Size = New Size(picPipeT3.Size.Width, GroupBox1.Size.Height - (picPipeT3.Size.Height + 150))
+        picPipeB3.Size = New Size(picPipeT3.Size.Width, GroupBox1.Size.Height - (picPipeT3.Size.Height + gapSize))
 
 
         picPipeB4.Location = New Point(picPipeT4.Location.X, picPipeT4.Size.Height + gapSize)
-        picPipeB4.Size = New Size(picPipeT4.Size.Width, GroupBox1.Size.Height - (picPipeT4.Size.Height + 150))
+        picPipeB4.Size = New Size(picPipeT4.Size.Width, GroupBox1.Size.Height - (picPipeT4.Size.Height + gapSize))
 
         picPipeB5.Location = New Point(picPipeT5.Location.X, picPipeT5.Size.Height + gapSize)
-        picPipeB5.Size = New Size(picPipeT5.Size.Width, GroupBox1.Size.Height - (picPipeT5.Size.Height + 150))
+        picPipeB5.Size = New Size(picPipeT5.Size.Width, GroupBox1.Size.Height - (picPipeT5.Size.Height + gapSize))
 
 
         picPipeB6.Location = New Point(picPipeT6.Location.X, picPipeT6.Size.Height + gapSize)
-        picPipeB6.Size = New Size(picPipeT6.Size.Width, GroupBox1.Size.Height - (picPipeT6.Size.Height + 150))
+        picPipeB6.Size = New Size(picPipeT6.Size.Width, GroupBox1.Size.Height - (picPipeT6.Size.Height + gapSize))
     End Sub
 
     Private Sub JumpTimer_Tick(sender As Object, e As EventArgs) Handles JumpTimer.Tick
@@ -133,26 +132,26 @@ Public Class Form1
         Next
 
         picPipeB1.Location = New Point(picPipeT1.Location.X, picPipeT1.Size.Height + gapSize)
-        picPipeB1.Size = New Size(picPipeT1.Size.Width, GroupBox1.Size.Height - (picPipeT1.Size.Height + 150))
+        picPipeB1.Size = New Size(picPipeT1.Size.Width, GroupBox1.Size.Height - (picPipeT1.Size.Height + gapSize))
 
 
         picPipeB2.Location = New Point(picPipeT2.Location.X, picPipeT2.Size.Height + gapSize)
-        picPipeB2.Size = New Size(picPipeT2.Size.Width, GroupBox1.Size.Height - (picPipeT2.Size.Height + 150))
+        picPipeB2.Size = New Size(picPipeT2.Size.Width, GroupBox1.Size.Height - (picPipeT2.Size.Height + gapSize))
 
 
         picPipeB3.Location = New Point(picPipeT3.Location.X, picPipeT3.Size.Height + gapSize)
-        picPipeB3.Size = New Size(picPipeT3.Size.Width, GroupBox1.Size.Height - (picPipeT3.Size.Height + 150))
+        picPipeB3.Size = New Size(picPipeT3.Size.Width, GroupBox1.Size.Height - (picPipeT3.Size.Height + gapSize))
 
 
         picPipeB4.Location = New Point(picPipeT4.Location.X, picPipeT4.Size.Height + gapSize)
-        picPipeB4.Size = New Size(picPipeT4.Size.Width, GroupBox1.Size.Height - (picPipeT4.Size.Height + 150))
+        picPipeB4.Size = New Size(picPipeT4.Size.Width, GroupBox1.Size.Height - (picPipeT4.Size.Height + gapSize))
 
         picPipeB5.Location = New Point(picPipeT5.Location.X, picPipeT5.Size.Height + gapSize)
-        picPipeB5.Size = New Size(picPipeT5.Size.Width, GroupBox1.Size.Height - (picPipeT5.Size.Height + 150))
+        picPipeB5.Size = New Size(picPipeT5.Size.Width, GroupBox1.Size.Height - (picPipeT5.Size.Height + gapSize))
 
 
         picPipeB6.Location = New Point(picPipeT6.Location.X, picPipeT6.Size.Height + gapSize)
-        picPipeB6.Size = New Size(picPipeT6.Size.Width, GroupBox1.Size.Height - (picPipeT6.Size.Height + 150))
+        picPipeB6.Size = New Size(picPipeT6.Size.Width, GroupBox1.Size.Height - (picPipeT6.Size.Height + gapSize))
         ' Falling stops at stageMaxY (484 - 33 = 451), the lowest top edge the player can have.
         If (jumping = False And playerY < stageMaxY) Then
             If playing Then
