@@ -48,7 +48,7 @@ namespace FlappyBird
             ticker.Start();
 
             var colorChangeTimer = new DispatcherTimer();
-            colorChangeTimer.Tick += new EventHandler(GeneralCounting);
+            colorChangeTimer.Tick += new EventHandler(ChangeColors);
             colorChangeTimer.Interval = new TimeSpan(0, 0, 0, 10, 0);
             colorChangeTimer.Start();
 
@@ -124,7 +124,7 @@ namespace FlappyBird
             }
         }
 
-        public void GeneralCounting(object sender, EventArgs e)
+        public void ChangeColors(object sender, EventArgs e)
         {
             List<Rectangle> allCutouts = new List<System.Windows.Shapes.Rectangle> { Cutout1, Cutout2, Cutout3, Cutout4, Cutout5 };
             byte[] red = new byte[1];
