@@ -254,8 +254,7 @@ namespace FlappyBird
                 // dialog is open.
                 lost = true;
                 CircleDisplay.Fill = new System.Windows.Media.SolidColorBrush(System.Windows.Media.Color.FromArgb(255, 255, 0, 0));
-                string curScore = score.ToString(); 
-                if (MessageBox.Show("Restart?", "You lose with a score of " + curScore ,MessageBoxButton.YesNo) == MessageBoxResult.Yes)
+                if (MessageBox.Show("Restart?", "You lose with a score of " + score, MessageBoxButton.YesNo) == MessageBoxResult.Yes)
                 {
                     Close();
                     // The restart launches a new copy of the executable after this window closes,
