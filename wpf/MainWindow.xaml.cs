@@ -83,7 +83,7 @@ namespace FlappyBird
             Panel.SetZIndex(Background, 10);
 
             // Each tuple holds bottom offset, left offset, height and gap top. Pipes start 250
-            // apart: with five pipes the lefts are 0, 250, 500, 750 and 800 before the +500 shift.
+            // apart: with five pipes the lefts are -200, 50, 300, 550 and 800 before the +500 shift.
             List<Tuple<int, int, int, int>> CoordList = CoordGen(rectangleGrouping.Count());
             for (int x = rectangleGrouping.Count; x > 0; x--)
             {
@@ -200,7 +200,7 @@ namespace FlappyBird
         }
 
         /// <summary>
-        /// The list is built in descending x, so index 0 gets the largest offset. Item1 and Item3
+        /// The list is built in descending x, so index 0 gets the smallest offset. Item1 and Item3
         /// are always 0 and 600.
         /// </summary>
         public List<Tuple<int, int, int, int>> CoordGen(int NumberofGens)
