@@ -236,8 +236,7 @@ namespace FlappyBird
             double HighBottom = HighTop + allCutouts[ClosestRectangleIndex].Height;
 
             double LeftCircleSide = Canvas.GetLeft(CircleDisplay);
-            // Height stands in for width here; the two are equal because the ellipse is a circle.
-            double LeftCircleRight = LeftCircleSide + CircleDisplay.Height;
+            double LeftCircleRight = LeftCircleSide + CircleDisplay.Width;
             double TopCircle = Canvas.GetTop(CircleDisplay);
             double BottomCircle = TopCircle + CircleDisplay.Height;
 
